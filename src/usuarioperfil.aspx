@@ -1,10 +1,10 @@
-<%@ Page Language="VB" AutoEventWireup="false" CodeFile="usuarioperfil.aspx.vb" Inherits="privado_usuarioperfil" %>
+<%@ Page Language="VB" AutoEventWireup="false" CodeBehind="usuarioperfil.aspx.vb" Inherits="privado_usuarioperfil" %>
 
 <!doctype html>
 <!--[if lt IE 7 ]><html class="ie ie6 no-js" lang="en"><![endif]-->
 <!--[if IE 7 ]><html class="ie ie7 no-js" lang="en"><![endif]-->
 <!--[if IE 8 ]><html class="ie ie8 no-js" lang="en"><![endif]-->
-<!--[if (gte IE 9)|!(IE)]><!-->
+<!--[if (gte IE 9)|!(IE)]>-->
 <html class="no-js" lang="en">
   <!--<![endif]-->
 
@@ -123,6 +123,6 @@
     <script id="script" type="text/javascript">
     </script>
     <!--[if lt IE 9]>
-    <script src="js/html5.js"></script>
-    <script src="js/css3-mediaqueries.js"></script>
+    <script src="js/html5.js" />
+    <script src="js/css3-mediaqueries.js" />
 <![endif]-->
