@@ -1,8 +1,3 @@
-Imports System.Net
-Imports System.Net.Http
-Imports System.Threading
-Imports Xunit
-
 ' Starts the site with run.sh as a user would, and stops its whole process tree afterwards.
 Public Class Sitio
     Implements IDisposable
@@ -42,5 +37,34 @@ Public Class SitioTests
         Dim respuesta = Sitio.NuevoCliente().GetAsync("usuarioperfil.aspx").Result
         Assert.Equal(HttpStatusCode.Found, respuesta.StatusCode)
         Assert.Equal("/login.aspx", respuesta.Headers.Location.OriginalString)
+    End Sub
+
+    ' Posts the login form back with its __VIEWSTATE and __EVENTVALIDATION, as a browser does.
+    Private Shared Function Ingresar(cliente As HttpClient, usuario As String, contrasena As String) As HttpResponseMessage
+        Dim formulario = cliente.GetStringAsync("login.aspx").Result
+        Dim campos As New Dictionary(Of String, String) From {
+            {"txtusuario", usuario}, {"txtcontrasena", contrasena}, {"btningresar", "Ingresar"}}
+        For Each oculto As Match In Regex.Matches(formulario, "name=""(__\w+)"" id=""\w+"" value=""([^""]*)""")
+            campos(oculto.Groups(1).Value) = oculto.Groups(2).Value
+        Next
+        Return cliente.PostAsync("login.aspx", New FormUrlEncodedContent(campos)).Result
+    End Function
+
+    <Fact>
+    Public Sub ElUsuarioIngresaYVeSuNombreEnElPerfil()
+        Dim cliente = Sitio.NuevoCliente()
+        Dim respuesta = Ingresar(cliente, "admin", "admin")
+        Assert.Equal(HttpStatusCode.Found, respuesta.StatusCode)
+        Assert.Equal("/usuarioperfil.aspx", respuesta.Headers.Location.OriginalString)
+        Assert.Contains("<span id=""usuario"">admin</span>", cliente.GetStringAsync("usuarioperfil.aspx").Result)
+    End Sub
+
+    <Fact>
+    Public Sub ContrasenaIncorrectaQuedaEnElLoginSinSesion()
+        Dim cliente = Sitio.NuevoCliente()
+        Dim respuesta = Ingresar(cliente, "admin", "incorrecta")
+        Assert.Equal(HttpStatusCode.OK, respuesta.StatusCode)
+        Assert.Contains("<span id=""mensaje"">Usuario o contrasena incorrectos</span>", respuesta.Content.ReadAsStringAsync().Result)
+        Assert.Equal("/login.aspx", cliente.GetAsync("usuarioperfil.aspx").Result.Headers.Location.OriginalString)
     End Sub
 End Class
